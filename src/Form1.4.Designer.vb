@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents KryptonButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents lblOnlineAktivace As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabPage3 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabPage4 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents KryptonGroup15 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents KryptonTextBox2 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonHeader15 As ComponentFactory.Krypton.Toolkit.KryptonHeader
+    Friend WithEvents ButtonSpecAny4 As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Friend WithEvents KryptonGroup17 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents WebBrowser2 As System.Windows.Forms.WebBrowser
+    Friend WithEvents KryptonPalette1 As ComponentFactory.Krypton.Toolkit.KryptonPalette
+    Friend WithEvents KryptonGroup6 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents panPoznámka As ComponentFactory.Krypton.Toolkit.KryptonHeader
+    Friend WithEvents chbtnPřipíchnuté10 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté9 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté8 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté7 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté6 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté5 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté4 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté3 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté2 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnPřipíchnuté1 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents rtbox As rtbPrint.RichTextBoxPrintCtrl.RichTextBoxPrintCtrl
+    Friend WithEvents KryptonCheckButton11 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents KryptonCheckSet1 As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents KryptonBorderEdge2 As ComponentFactory.Krypton.Toolkit.KryptonBorderEdge
+    Friend WithEvents KryptonBorderEdge7 As ComponentFactory.Krypton.Toolkit.KryptonBorderEdge
+    Friend WithEvents KryptonBorderEdge3 As ComponentFactory.Krypton.Toolkit.KryptonBorderEdge
+    Friend WithEvents KryptonBorderEdge4 As ComponentFactory.Krypton.Toolkit.KryptonBorderEdge
+    Friend WithEvents KryptonBorderEdge8 As ComponentFactory.Krypton.Toolkit.KryptonBorderEdge
+    Friend WithEvents KryptonBorderEdge10 As ComponentFactory.Krypton.Toolkit.KryptonBorderEdge
+    Friend WithEvents btnUnderline As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents btnRight As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents btnItalic As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents btnBold As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents btnCenter As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents btnLeft As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents KryptonButton23 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton13 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton14 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton15 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton16 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton18 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnUndo As ComponentFactory.Krypton.Toolkit.KryptonButton
+End Class
