@@ -204,6 +204,7 @@ Partial Public Class Form1
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, System.Reflection.MethodBase.GetCurrentMethod().Name) : Threading.Thread.Sleep(3)
         End If
         cbPřesunSekce.Items.Clear()
+        cbSkupina.Items.Clear()
 
         treeSprávce.Nodes.Clear()
         treeJumpList.Nodes.Clear()
@@ -218,6 +219,7 @@ Partial Public Class Form1
             treeSprávce.Nodes(sekčník - 1).BackColor = Color.WhiteSmoke
             treeJumpList.Nodes(sekčník - 1).BackColor = Color.WhiteSmoke
             cbPřesunSekce.Items.Add(stoSekčník)
+            cbSkupina.Items.Add(stoSekčník)
             For subSekčník = 1 To My.Computer.FileSystem.GetFiles(SharePath & "\" & stoSekčník).Count
                 stoSubSekčník = My.Computer.FileSystem.GetFileInfo(My.Computer.FileSystem.GetFiles(SharePath & "\" & stoSekčník).Item(subSekčník - 1)).Name
                 treeSprávce.Nodes(sekčník - 1).Nodes.Add(stoSubSekčník)

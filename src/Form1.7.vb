@@ -20,7 +20,6 @@ Partial Public Class Form1
 
     'Globální proměnné
 
-    Declare Sub Sleep Lib "kernel32.dll" Alias "Sleep" (ByVal Milliseconds As Integer)
 
     Private Sub KryptonButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUložitKlíč.Click
         If Log Then

@@ -305,7 +305,7 @@ Partial Public Class Form1
         ZobrazitPanelMožností(False)
     End Sub
 
-    Private Sub btnPaste_Click(sender As Object, e As EventArgs) Handles btnPaste.Click
+    Private Sub btnPaste_Click(sender As Object, e As EventArgs) Handles btnPaste.Click, cmiVložit.Click
         If Log = True Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, System.Reflection.MethodBase.GetCurrentMethod().Name)
             Threading.Thread.Sleep(3)
@@ -316,7 +316,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub btnCopy_Click(sender As Object, e As EventArgs) Handles btnCopy.Click
+    Private Sub btnCopy_Click(sender As Object, e As EventArgs) Handles btnCopy.Click, cmiKopírovat.Click
         If Log = True Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, System.Reflection.MethodBase.GetCurrentMethod().Name)
             Threading.Thread.Sleep(3)
@@ -327,7 +327,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub btnCut_Click(sender As Object, e As EventArgs) Handles btnCut.Click
+    Private Sub btnCut_Click(sender As Object, e As EventArgs) Handles btnCut.Click, cmivyjmout.Click
         If Log = True Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, System.Reflection.MethodBase.GetCurrentMethod().Name)
             Threading.Thread.Sleep(3)

@@ -16,52 +16,10 @@ Imports ComponentFactory.Krypton.Navigator
 Namespace Global.Gold_MyMemory
 Partial Public Class Form1 : Inherits KryptonForm : Implements IComparer
 
-    Friend WithEvents KryptonPanel2 As ComponentFactory.Krypton.Toolkit.KryptonPanel
-    Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
-    Friend WithEvents SlideAktualizace As DevExpress.XtraEditors.Controls.ImageSlider
-    Friend WithEvents SlideAktivace As DevExpress.XtraEditors.Controls.ImageSlider
-    Friend WithEvents SlideAktual_img As DevExpress.XtraEditors.Controls.ImageSlider
-    Friend WithEvents SlideAktiv_img As DevExpress.XtraEditors.Controls.ImageSlider
-    Friend WithEvents chbGrEff As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
-    Friend WithEvents chbOnTop As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
-    Friend WithEvents chbOnTask As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
-    Friend WithEvents panPoznámka As ComponentFactory.Krypton.Toolkit.KryptonHeader
-    Friend WithEvents chbtnPřipíchnuté10 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté9 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté8 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté7 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté6 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté5 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté4 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté3 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté2 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents chbtnPřipíchnuté1 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
-    Friend WithEvents rtbox As rtbPrint.RichTextBoxPrintCtrl.RichTextBoxPrintCtrl
-    Friend WithEvents cbFont As ComponentFactory.Krypton.Toolkit.KryptonComboBox
-    Friend WithEvents tabMožnosti As DevExpress.XtraTab.XtraTabControl
-    Friend WithEvents panAudioTack As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
-    Friend WithEvents cbLayouts As ComponentFactory.Krypton.Toolkit.KryptonComboBox
-    Friend WithEvents LayoutCorY As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents LayoutCorX As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
 
-    Public Skupina_Poznámka() As String
-    Public ini As IniReader
-    Dim COlabel As Integer
-    Public logIni, iniCO As IniReader
-#Region " API Sleep"
-    Public Declare Sub Sleep Lib "kernel32.dll" (ByVal Milliseconds As Integer)
-#End Region
-
-    Dim otevřeno_uloženo() As Boolean
-    Dim setGraphicsEffects As Boolean
 
 #Region "Form1_Load"
 
-    Public InternCommand As String
-    Dim CommandInputArg As String
-    Dim SharePath As String
-    Dim Load, SoukromáPoznámka As Boolean
-    Dim Log As Boolean
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
@@ -291,7 +249,7 @@ La:
         If Log = True Then logIni.Write(DateString, " " & TimeString & " " & Now.Millisecond, System.Reflection.MethodBase.GetCurrentMethod().Name) : Thread.Sleep(3)
         ' If the image cannot be loaded, including when Layout is empty and the path is just the
         ' folder, all three images are cleared and nothing is drawn.
-        Try : Me.StateCommon.Header.Back.Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Layout\" & ini.ReadString("Settings", "Layout", "")) : Catch ex As Exception : Me.StateCommon.Header.Back.Image = Nothing : Me.StateCommon.Back.Image = Nothing : Me.KryptonPanel2.StateCommon.Image = Nothing : Exit Sub : End Try
+        Try : Me.StateCommon.Header.Back.Image = Drawing.Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes(My.Application.Info.DirectoryPath & "\Layout\" & ini.ReadString("Settings", "Layout", "")))) : Catch ex As Exception : Me.StateCommon.Header.Back.Image = Nothing : Me.StateCommon.Back.Image = Nothing : Me.KryptonPanel2.StateCommon.Image = Nothing : Exit Sub : End Try
 
         ' The top-left 700 × 350 pixels of the layout image become the form background.
         Dim zdroj As New Rectangle(0, 0, 700, 350)
