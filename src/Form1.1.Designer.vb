@@ -633,13 +633,12 @@ Partial Class Form1
         'KryptonButton2
         '
         Me.KryptonButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.KryptonButton2.Location = New System.Drawing.Point(852, 0)
+        Me.KryptonButton2.Location = New System.Drawing.Point(792, 0)
         Me.KryptonButton2.Name = "KryptonButton2"
-        Me.KryptonButton2.Size = New System.Drawing.Size(30, 22)
+        Me.KryptonButton2.Size = New System.Drawing.Size(90, 22)
         Me.KryptonButton2.TabIndex = 1
         Me.KryptonButton2.TabStop = False
-        Me.ToolTip1.SetToolTip(Me.KryptonButton2, "Minimalizovat")
-        Me.KryptonButton2.Values.Text = "_"
+        Me.KryptonButton2.Values.Text = "Minimalizovat"
         '
         'XtraTabPage1
         '

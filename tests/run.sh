@@ -1,0 +1,16 @@
+#!/usr/bin/env bash
+# Builds the program and runs its tests under Mono and Xvfb. The update server's host names
+# point at this machine (hosts file) and a copy of stubs/updates is served there, so the
+# program's start-up update check answers at once; tests write the served version file.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build tests/Tests.vbproj -nologo -v q
+export GMM_UPDATES="$(mktemp -d)"
+cp -r stubs/updates/. "$GMM_UPDATES"
+grep -q "updates.example" /etc/hosts || echo "127.0.0.1 updates.example keys.example" >> /etc/hosts
+python3 -m http.server 80 --bind 127.0.0.1 --directory "$GMM_UPDATES" >/dev/null 2>&1 &
+server=$!
+trap 'kill $server' EXIT
+sleep 1
+cd tests/bin/Debug/net48
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono Tests.exe
