@@ -1009,19 +1009,19 @@ Partial Class Form1
         '
         Me.rb2nd.Location = New System.Drawing.Point(606, 152)
         Me.rb2nd.Name = "rb2nd"
-        Me.rb2nd.Size = New System.Drawing.Size(101, 20)
+        Me.rb2nd.Size = New System.Drawing.Size(150, 20)
         Me.rb2nd.TabIndex = 11
         Me.rb2nd.TabStop = False
-        Me.rb2nd.Values.Text = "Po dvou dnech"
+        Me.rb2nd.Values.Text = "Je-li starší než den"
         '
         'rb3rd
         '
         Me.rb3rd.Location = New System.Drawing.Point(606, 176)
         Me.rb3rd.Name = "rb3rd"
-        Me.rb3rd.Size = New System.Drawing.Size(70, 20)
+        Me.rb3rd.Size = New System.Drawing.Size(170, 20)
         Me.rb3rd.TabIndex = 12
         Me.rb3rd.TabStop = False
-        Me.rb3rd.Values.Text = "Po týdnu"
+        Me.rb3rd.Values.Text = "Je-li starší než tři dny"
         '
         'rbVždy
         '
