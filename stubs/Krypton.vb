@@ -784,8 +784,12 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Property Image As Image
         Public Event Click As EventHandler
 
+        Public Sub PerformClick()
+            RaiseEvent Click(Me, EventArgs.Empty)
+        End Sub
+
         Friend Overrides Sub AddTo(items As ToolStripItemCollection)
-            items.Add(New ToolStripMenuItem(Text, Image, Sub() RaiseEvent Click(Me, EventArgs.Empty)))
+            items.Add(New ToolStripMenuItem(Text, Image, Sub() PerformClick()))
         End Sub
     End Class
 

@@ -69,7 +69,9 @@ Module Program
                 For Each pole In okno.Controls.OfType(Of TextBox)
                     pole.Text = VstupníText
                 Next
-                okno.DialogResult = DialogResult.OK
+                ' A file dialog takes its preset FileName only through its own Open button.
+                Dim otevřít = okno.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open")
+                If otevřít IsNot Nothing Then otevřít.PerformClick() Else okno.DialogResult = DialogResult.OK
             End If
         Next
     End Sub
@@ -116,6 +118,7 @@ Module Program
     Sub Otevřít(ByVal f As Form1, ByVal skupina As Integer, ByVal poznámka As Integer)
         f.tabMožnosti.SelectedTabPageIndex = 1
         Klik(f.tabMožnosti)
+        f.treePoznámky.SelectedNode = Nothing
         f.treePoznámky.SelectedNode = f.treePoznámky.Nodes(skupina).Nodes(poznámka)
         Pumpovat(50)
     End Sub

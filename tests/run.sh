@@ -2,6 +2,7 @@
 # Builds the program and runs its tests under Mono and Xvfb. The update server's host names
 # point at this machine (hosts file) and a copy of stubs/updates is served there, so the
 # program's start-up update check answers at once; tests write the served version file.
+# Printing needs a printer: a CUPS PDF printer is set up when none is there.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/Tests.vbproj -nologo -v q
@@ -10,7 +11,13 @@ cp -r stubs/updates/. "$GMM_UPDATES"
 grep -q "updates.example" /etc/hosts || echo "127.0.0.1 updates.example keys.example" >> /etc/hosts
 python3 -m http.server 80 --bind 127.0.0.1 --directory "$GMM_UPDATES" >/dev/null 2>&1 &
 server=$!
-trap 'kill $server' EXIT
+trap 'kill $server 2>/dev/null || true' EXIT
+if ! lpstat -d >/dev/null 2>&1; then
+  pgrep -x cupsd >/dev/null || cupsd
+  sleep 1
+  lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+  lpadmin -d PDF
+fi
 sleep 1
 cd tests/bin/Debug/net48
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono Tests.exe
