@@ -15,6 +15,7 @@ Module Program
     Public Zprávy As New List(Of String)
     Public Odpovědi As New Queue(Of DialogResult)
     Public VstupníText As String = ""
+    Private Otevřená As New Dictionary(Of Form, Date)
     Private WithEvents Hlídač As New Windows.Forms.Timer With {.Interval = 100}
 
     Function Main() As Integer
@@ -65,7 +66,11 @@ Module Program
                 Zprávy.Add(CStr(text.GetValue(okno)))
                 Dim otázka = okno.GetType.GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(okno) = MessageBoxButtons.YesNo
                 okno.DialogResult = If(Odpovědi.Count > 0, Odpovědi.Dequeue, If(otázka, DialogResult.No, DialogResult.OK))
-            Else
+            ElseIf Not Otevřená.ContainsKey(okno) Then
+                ' Other dialogs stay open a moment, so that a print preview lays out its pages.
+                Otevřená(okno) = Now
+            ElseIf Now > Otevřená(okno).AddMilliseconds(700) Then
+                Otevřená.Remove(okno)
                 For Each pole In okno.Controls.OfType(Of TextBox)
                     pole.Text = VstupníText
                 Next
