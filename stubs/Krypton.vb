@@ -419,6 +419,29 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonForm
         Inherits Form
         Public ReadOnly Property StateCommon As New PaletteState(Me)
+        Private načteno, vLoad As Boolean, odloženo As Boolean?
+
+        ' Mono re-creates the window when ShowInTaskbar changes and then raises Load again; done
+        ' inside Load, the re-creation leaves X11 messages for the old window. So Load runs once, as
+        ' on Windows, and a change made during Load is applied just after it.
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            If načteno Then Exit Sub
+            načteno = True : vLoad = True
+            MyBase.OnLoad(e)
+            vLoad = False
+            If odloženo.HasValue Then BeginInvoke(New Action(Sub() If odloženo.HasValue Then ShowInTaskbar = odloženo.Value))
+        End Sub
+
+        Public Shadows Property ShowInTaskbar As Boolean
+            Get
+                Return If(odloženo, MyBase.ShowInTaskbar)
+            End Get
+            Set(value As Boolean)
+                If vLoad Then odloženo = value : Exit Property
+                odloženo = Nothing
+                MyBase.ShowInTaskbar = value
+            End Set
+        End Property
     End Class
 
     Public Class KryptonButton
