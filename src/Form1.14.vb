@@ -136,7 +136,8 @@ Partial Public Class Form1
         If Log Then logIni.Write(DateString, TimeString & " " & Now.Millisecond, MethodBase.GetCurrentMethod().Name) : Threading.Thread.Sleep(3)
         Dim skupina As TreeNode = If(e.Node.Parent, e.Node)
         cbSkupina.SelectedIndex = cbSkupina.FindStringExact(skupina.Text)
-        If e.Node.Parent IsNot Nothing Then cbPoznámka.Text = e.Node.Text
+        ' A group node leaves no note chosen, so the note buttons cannot act on the last one.
+        cbPoznámka.Text = If(e.Node.Parent Is Nothing, "", e.Node.Text)
     End Sub
 
     Private Sub cbSkupina_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbSkupina.SelectedIndexChanged
