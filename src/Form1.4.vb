@@ -183,7 +183,8 @@ Partial Public Class Form1
         Next
         Dim list As New ArrayList
         list.AddRange(listZálohy.Items)
-        ' The list is shown in the reverse of the order GetFiles returns.
+        ' Backup names are dates, so sorted and reversed the newest comes first.
+        list.Sort(Me)
         list.Reverse()
         listZálohy.Items.Clear()
         listZálohy.Items.AddRange(list.ToArray)

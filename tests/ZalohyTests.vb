@@ -22,11 +22,12 @@ Module ZalohyTests
         Dim f = Spustit()
         Klik(f.KryptonButton19)
         Ověřit(f.XtraTabControl1.SelectedTabPageIndex = 2 And f.listZálohy.Items.Count = 0, "prázdná stránka Zálohy")
+        File.WriteAllBytes(Zálohy & "/2000-01-01 10-00-00.zip", New Byte() {})
         Klik(f.KryptonButton22)
         Ověřit(Zprávy.SequenceEqual({"Záloha poznámek byla vytvořena"}), "potvrzení " & String.Join("/", Zprávy))
-        Dim nová = Path.GetFileName(Directory.GetFiles(Zálohy).Single)
+        Dim nová = Path.GetFileName(Directory.GetFiles(Zálohy).Max)
         Ověřit(nová.StartsWith(Format(Now, "yyyy-MM-dd ")) And nová.EndsWith(".zip"), "nový zip " & nová)
-        Ověřit(f.listZálohy.Items.Count = 1 And f.listZálohy.Text = nová, "vybraná v seznamu " & f.listZálohy.Text)
+        Ověřit(f.listZálohy.Items.Count = 2 And f.listZálohy.Text = nová, "nejnovější první v seznamu " & f.listZálohy.Text)
         Ověřit(File.ReadAllLines(AppDir & "/set.ini").Contains("lstBackup=" & Dnes), "lstBackup dnešní")
     End Sub
 
