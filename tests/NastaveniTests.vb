@@ -144,6 +144,13 @@ Module NastaveniTests
         f.tbNewPath.Text = nová
         Klik(f.KryptonButton33)
         Čekat(Function() f.IsDisposed, "zavření okna")
+        ' Closing starts the program again; that second window is ended here.
+        Dim znovu As Process = Nothing
+        Čekat(Function()
+                  znovu = Process.GetProcesses().FirstOrDefault(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("Gold! MyMemory.exe"))
+                  Return znovu IsNot Nothing
+              End Function, "nové spuštění programu")
+        znovu.Kill()
         Ověřit(Zprávy.Count = 1 AndAlso Zprávy(0).StartsWith("Změna umístění uložena"), "hlášení " & String.Join("/", Zprávy))
         Ověřit(TextPoznámky(nová & "\Práce\úkoly.rtf") = "Zavolat" And Not File.Exists(Data & "\Práce\úkoly.rtf"), "poznámky přesunuty")
         Ověřit(Ini("DataPath", Uživatel) = nová, "DataPath")
