@@ -12,9 +12,9 @@ grep -q "updates.example" /etc/hosts || echo "127.0.0.1 updates.example keys.exa
 python3 -m http.server 80 --bind 127.0.0.1 --directory "$GMM_UPDATES" >/dev/null 2>&1 &
 server=$!
 trap 'kill $server 2>/dev/null || true' EXIT
-if ! lpstat -d >/dev/null 2>&1; then
+if ! lpstat -d 2>/dev/null | grep -q "destination: "; then
   pgrep -x cupsd >/dev/null || cupsd
-  sleep 1
+  for _ in 1 2 3 4 5 6 7 8 9 10; do lpstat -r >/dev/null 2>&1 && break; sleep 1; done
   lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
   lpadmin -d PDF
 fi
