@@ -657,6 +657,7 @@ Partial Class Form1
         'tabMožnosti
         '
         Me.tabMožnosti.Dock = System.Windows.Forms.DockStyle.Left
+        Me.tabMožnosti.HeaderLocation = DevExpress.XtraTab.TabHeaderLocation.Left
         Me.tabMožnosti.Location = New System.Drawing.Point(0, 0)
         Me.tabMožnosti.Name = "tabMožnosti"
         Me.tabMožnosti.Size = New System.Drawing.Size(39, 436)

@@ -600,11 +600,16 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Property ItemStyle As ButtonStyle
     End Class
 
+    ' Keeps the size it is given, where a WinForms TrackBar sizes itself.
     Public Class KryptonTrackBar
         Inherits TrackBar
         Public Property BackStyle As PaletteBackStyle
         Public Property DrawBackground As Boolean = True
         Public Property TrackBarSize As PaletteTrackBarSize = PaletteTrackBarSize.Medium
+
+        Public Sub New()
+            AutoSize = False
+        End Sub
     End Class
 
     Public Class KryptonPanel
