@@ -21,10 +21,9 @@ Partial Public Class Form1
             ' applied.
             If rtbox.SelectionFont Is Nothing = False Then
                 Dim Previous As Font = rtbox.SelectionFont
-                Dim Style As FontStyle
-                ' Style starts as Regular, so the new font carries only italic or nothing. Any
-                ' bold or underline on the selection is dropped.
-                If rtbox.SelectionFont.Italic = False And btnItalic.Checked Then Style = FontStyle.Italic
+                ' Style keeps the selection's other styles, and italic is added or dropped.
+                Dim Style As FontStyle = Previous.Style And Not FontStyle.Italic
+                If rtbox.SelectionFont.Italic = False And btnItalic.Checked Then Style = Style Or FontStyle.Italic
                 rtbox.SelectionFont = New Font(Previous.FontFamily, Previous.Size, Style)
             End If
         Catch ex As Exception
@@ -37,10 +36,9 @@ Partial Public Class Form1
         Try
             If rtbox.SelectionFont Is Nothing = False Then
                 Dim Previous As Font = rtbox.SelectionFont
-                Dim Style As FontStyle
-                ' Style starts as Regular, so the new font carries only underline or nothing. Any
-                ' bold or italic on the selection is dropped.
-                If rtbox.SelectionFont.Underline = False And btnUnderline.Checked Then Style = FontStyle.Underline
+                ' Style keeps the selection's other styles, and underline is added or dropped.
+                Dim Style As FontStyle = Previous.Style And Not FontStyle.Underline
+                If rtbox.SelectionFont.Underline = False And btnUnderline.Checked Then Style = Style Or FontStyle.Underline
                 rtbox.SelectionFont = New Font(Previous.FontFamily, Previous.Size, Style)
             End If
         Catch ex As Exception
@@ -176,11 +174,8 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
 
-            ' With two or more styles active, bold and italic show unchecked and underline keeps
-            ' its state.
+            ' With two or more styles active, each style button keeps its state.
             If CountStyles(0) > 1 Then
-                btnItalic.Checked = False
-                btnBold.Checked = False
                 zobrazeníVelikosti = False
             End If
 
@@ -239,9 +234,10 @@ Partial Public Class Form1
         Dim BoldStyle As Boolean = btnBold.Checked
         Dim Italic As Boolean = btnItalic.Checked
         Dim Under As Boolean = btnUnderline.Checked
-        ' The new font takes the control's own font family and a regular style.
+        ' The new font keeps the selection's font family (the control's own for a mixed
+        ' selection) and takes a regular style.
         If zobrazeníVelikosti = False Then
-            rtbox.SelectionFont = New Font(rtbox.Font.FontFamily, CType(cbSize.Text, Single))
+            rtbox.SelectionFont = New Font(If(rtbox.SelectionFont, rtbox.Font).FontFamily, CType(cbSize.Text, Single))
         Else
             Exit Sub
         End If
@@ -279,11 +275,11 @@ Partial Public Class Form1
             ' Clearing the flag means later changes to the text do nothing until the list is
             ' opened again.
             změnaFontu = False
+            ' The new font is Regular, so all style buttons are cleared.
+            btnBold.Checked = False
+            btnItalic.Checked = False
+            btnUnderline.Checked = False
         End If
-        ' The new font is Regular, so all style buttons are cleared.
-        btnBold.Checked = False
-        btnItalic.Checked = False
-        btnUnderline.Checked = False
         rtbox.Focus()
 
     End Sub
@@ -346,12 +342,13 @@ Partial Public Class Form1
         Try
             PrintPreviewDialog1.Document = PrintDocument1
             PageSetupDialog1.Document = PrintDocument1
-            ' The stored value is divided by 2.666, and the Integer margin takes the rounded
-            ' result. For example, the default 20 gives 8, and 200 gives 75.
-            PageSetupDialog1.PageSettings.Margins.Left = (ini.ReadInteger("PrintSet", "L", 20) / 2.666)
-            PageSetupDialog1.PageSettings.Margins.Right = (ini.ReadInteger("PrintSet", "R", 20) / 2.666)
-            PageSetupDialog1.PageSettings.Margins.Top = (ini.ReadInteger("PrintSet", "T", 20) / 2.666)
-            PageSetupDialog1.PageSettings.Margins.Bottom = (ini.ReadInteger("PrintSet", "B", 20) / 2.666)
+            ' The stored tenths of a millimetre are divided by 2.54 into hundredths of an inch, and
+            ' the Integer margin takes the rounded result. For example, the default 20 gives 8, and
+            ' 200 gives 79.
+            PageSetupDialog1.PageSettings.Margins.Left = (ini.ReadInteger("PrintSet", "L", 20) / 2.54)
+            PageSetupDialog1.PageSettings.Margins.Right = (ini.ReadInteger("PrintSet", "R", 20) / 2.54)
+            PageSetupDialog1.PageSettings.Margins.Top = (ini.ReadInteger("PrintSet", "T", 20) / 2.54)
+            PageSetupDialog1.PageSettings.Margins.Bottom = (ini.ReadInteger("PrintSet", "B", 20) / 2.54)
             PrintPreviewDialog1.ShowDialog()
 
         Catch ex As Exception
@@ -366,10 +363,10 @@ Partial Public Class Form1
             PrintDialog1.Document = PrintDocument1
             PageSetupDialog1.Document = PrintDocument1
             ' The same scaling is used for preview.
-            PageSetupDialog1.PageSettings.Margins.Left = (ini.ReadInteger("PrintSet", "L", 20) / 2.666)
-            PageSetupDialog1.PageSettings.Margins.Right = (ini.ReadInteger("PrintSet", "R", 20) / 2.666)
-            PageSetupDialog1.PageSettings.Margins.Top = (ini.ReadInteger("PrintSet", "T", 20) / 2.666)
-            PageSetupDialog1.PageSettings.Margins.Bottom = (ini.ReadInteger("PrintSet", "B", 20) / 2.666)
+            PageSetupDialog1.PageSettings.Margins.Left = (ini.ReadInteger("PrintSet", "L", 20) / 2.54)
+            PageSetupDialog1.PageSettings.Margins.Right = (ini.ReadInteger("PrintSet", "R", 20) / 2.54)
+            PageSetupDialog1.PageSettings.Margins.Top = (ini.ReadInteger("PrintSet", "T", 20) / 2.54)
+            PageSetupDialog1.PageSettings.Margins.Bottom = (ini.ReadInteger("PrintSet", "B", 20) / 2.54)
             If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 PrintDocument1.Print()
             End If

@@ -135,19 +135,21 @@ Partial Public Class Form1
         If otevřeno_uloženo(0) Then
             Try
                 ' The file path is SharePath\group\note, taken from Skupina_Poznámka(0) and (1). A
-                ' failed save is ignored silently and leaves otevřeno_uloženo(1) unchanged.
+                ' failed save is reported and leaves otevřeno_uloženo(1) and the editor unchanged.
                 rtbox.SaveFile(SharePath & "\" & Skupina_Poznámka(0) & "\" & Skupina_Poznámka(1), RichTextBoxStreamType.RichText)
                 otevřeno_uloženo(1) = True
                 KryptonMessageBox.Show("Uloženo", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch exc As Exception
-
+                KryptonMessageBox.Show("Chyba při ukládání: " & exc.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
 
         Else
             If zavírání Then Exit Sub
             KryptonMessageBox.Show("Při prvním ukládání nové poznámky zadejte níže potřebné údaje (název skupiny a poznámky)", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
         End If
-        ' This runs whether or not the save above succeeded. It returns the editor to the new-note
+        ' This runs only after the save above succeeded. It returns the editor to the new-note
         ' state.
         If vyčistitList Then
             rtbox.Text = ""

@@ -121,12 +121,14 @@ Partial Public Class Form1
 
         If SoukromáPoznámka = True Then Exit Sub
         ' The open note is saved before the fields below are cleared. Reversing these two steps
-        ' would save an empty note or lose the text.
+        ' would save an empty note or lose the text. A note left unsaved brings the editor back,
+        ' so nothing is cleared.
         If Load = False Then
             If XtraTabControl1.SelectedTabPageIndex > 0 Then
                 If otevřeno_uloženo(1) = False Then
 
                     UložitPoznámku()
+                    If otevřeno_uloženo(1) = False Then XtraTabControl1.SelectedTabPageIndex = 0
                 End If
             End If
 

@@ -34,6 +34,7 @@ Partial Public Class Form1
                 netverze = LineInput(1)
                 FileClose(1)
             Catch ex As Exception
+                FileClose(1)
                 netverze = "0.01"
             End Try
         Catch ex As Exception

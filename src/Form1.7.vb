@@ -219,6 +219,7 @@ Partial Public Class Form1
                 End Try
                 Process.Start(My.Application.Info.DirectoryPath & "\Gold! MyMemory.exe")
             Catch ex As Exception
+                KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             Exit Sub
         End If
@@ -241,12 +242,14 @@ Partial Public Class Form1
         zavírání = True
         ' When the note file under SharePath is missing but the file from the command line exists,
         ' the note is saved next to that file with ".new" in place of ".dll". The handler then
-        ' returns without deleting the CO label or running a backup.
+        ' returns without deleting the CO label or running a backup; a failed save keeps the
+        ' window open.
         If My.Computer.FileSystem.FileExists(SharePath & "\" & Skupina_Poznámka(0) & "\" & Skupina_Poznámka(1)) = False And My.Computer.FileSystem.FileExists(CommandInputArg) Then
             Try
                 Me.rtbox.SaveFile(CommandInputArg.Replace(".dll", ".new"), RichTextBoxStreamType.RichText)
             Catch ex As Exception
                 KryptonMessageBox.Show("Chyba při ukládání: " & ex.Message)
+                e.Cancel = True
             End Try
             Exit Sub
         Else

@@ -251,8 +251,10 @@ Partial Public Class Form1
         End If
 
         ' Saving runs first, before Skupina_Poznámka is overwritten with the favourite's values.
-        ' Only index 1 of otevřeno_uloženo is checked.
+        ' Only index 1 of otevřeno_uloženo is checked; a note left unsaved (a new one to be
+        ' named, or a failed write) stays open.
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         ' Button N reads ItemNSek and ItemNPoz from the same JumpList section that fills jump list
         ' slot N. A missing key gives "-" for that part.
@@ -271,6 +273,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item2Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item2Poz", "-")
@@ -283,6 +286,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item3Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item3Poz", "-")
@@ -295,6 +299,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item4Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item4Poz", "-")
@@ -307,6 +312,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item5Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item5Poz", "-")
@@ -319,6 +325,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item6Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item6Poz", "-")
@@ -332,6 +339,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item7Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item7Poz", "-")
@@ -344,6 +352,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item8Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item8Poz", "-")
@@ -356,6 +365,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item9Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item9Poz", "-")
@@ -368,6 +378,7 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
+        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item10Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item10Poz", "-")

@@ -25,18 +25,19 @@ Partial Public Class Form1
             If iniCO.ReadString(iniCO.GetSectionNames(y), "co", Nothing) = Skupina_Poznámka(0) & "-" & Skupina_Poznámka(1) And Not iniCO.GetSectionNames(y) = CStr(COlabel) Then
                 If KryptonMessageBox.Show("Otevíraná poznámka je již otevřena v jiném okně programu Gold! MyMemory." & vbCrLf & "Chcete poznámku přesto otevřít?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                     ' Yes removes the other window's entry and stops at the first match; No aborts
-                    ' opening, so the current note stays loaded.
+                    ' opening, so the current note stays loaded under its own names.
                     iniCO.DeleteSection(iniCO.GetSectionNames(y))
                     Exit For
                 Else
+                    Skupina_Poznámka = If(otevřeno_uloženo(0), Split(panPoznámka.Text, " \ "), New String(1) {})
                     Exit Sub
                 End If
             End If
         Next
 
         Try
-            ' Skupina_Poznámka(1) already carries the ".rtf" extension. A failed load is ignored
-            ' and leaves the flags, iniCO and the title unchanged.
+            ' Skupina_Poznámka(1) already carries the ".rtf" extension. A failed load leaves the
+            ' flags, iniCO and the title unchanged, and the names go back to the loaded note.
             rtbox.LoadFile(SharePath & "\" & Skupina_Poznámka(0) & "\" & Skupina_Poznámka(1), RichTextBoxStreamType.RichText)
             ' Loading raises TextChanged, which clears the no-changes flag, so both flags must be
             ' set after LoadFile: (0) means the note is backed by a file and (1) means there are
@@ -48,7 +49,7 @@ Partial Public Class Form1
             iniCO.Write(COlabel, "co", Skupina_Poznámka(0) & "-" & Skupina_Poznámka(1))
             panPoznámka.Text = Skupina_Poznámka(0) & " \ " & Skupina_Poznámka(1)
         Catch ex As Exception
-
+            Skupina_Poznámka = If(otevřeno_uloženo(0), Split(panPoznámka.Text, " \ "), New String(1) {})
         End Try
         ZobrazitPanelMožností(False)
 
@@ -107,11 +108,14 @@ Partial Public Class Form1
 
         If otevřeno_uloženo(0) = True Then
             Try
-                ' If the write fails, the no-changes flag stays False and the note still counts as
-                ' edited.
+                ' If the write fails, the user is told, the no-changes flag stays False, the note
+                ' still counts as edited and the window does not close.
                 rtbox.SaveFile(SharePath & "\" & Skupina_Poznámka(0) & "\" & Skupina_Poznámka(1), RichTextBoxStreamType.RichText)
                 otevřeno_uloženo(1) = True
             Catch ex As Exception
+                KryptonMessageBox.Show("Chyba při ukládání: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                zavírání = False
+                Exit Sub
             End Try
         Else
             ' An empty new note has nothing to save, so closing is allowed.
@@ -218,6 +222,8 @@ Partial Public Class Form1
             'vytvoření proměnné
             If otevřeno_uloženo(1) = False Then
                 UložitPoznámku()
+                ' A note left unsaved (a new one to be named, or a failed write) stays open.
+                If otevřeno_uloženo(1) = False Then Exit Sub
             End If
             Skupina_Poznámka(0) = treePoznámky.SelectedNode.FullPath.ToString.Replace("\" & treePoznámky.SelectedNode.Text, "")
             Skupina_Poznámka(1) = treePoznámky.SelectedNode.Text
@@ -248,11 +254,12 @@ Partial Public Class Form1
 
             Try
                 ' The new file takes whatever the editor holds now, and the menu is rebuilt only
-                ' if that write succeeds.
+                ' if that write succeeds; a failed write is reported and the note stays new.
                 rtbox.SaveFile(SharePath & "\" & Skupina_Poznámka(0) & "\" & Skupina_Poznámka(1), RichTextBoxStreamType.RichText)
                 SestaveníMenu()
             Catch ex As Exception
-
+                KryptonMessageBox.Show("Chyba při ukládání: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
 
             otevřeno_uloženo(0) = True
@@ -371,12 +378,11 @@ Partial Public Class Form1
             ' changed.
             If rtbox.SelectionFont IsNot Nothing Then
                 Dim currentFont As System.Drawing.Font = rtbox.SelectionFont
-                ' newFontStyle starts as Regular, so the result is Bold only when the selection is
-                ' not bold and the button is checked, and Regular otherwise; other style flags are
-                ' not carried over.
-                Dim newFontStyle As System.Drawing.FontStyle
+                ' newFontStyle keeps the selection's other styles, and bold is added only when the
+                ' selection is not bold and the button is checked.
+                Dim newFontStyle As System.Drawing.FontStyle = currentFont.Style And Not System.Drawing.FontStyle.Bold
                 If rtbox.SelectionFont.Bold = False And btnBold.Checked = True Then
-                    newFontStyle = System.Drawing.FontStyle.Bold
+                    newFontStyle = newFontStyle Or System.Drawing.FontStyle.Bold
                 End If
                 rtbox.SelectionFont = New Font(currentFont.FontFamily, currentFont.Size, newFontStyle)
             End If

@@ -13,6 +13,26 @@ Module EditorTests
         Ověřit(f.rtbox.SelectionFont.Italic And f.rtbox.SelectionAlignment = HorizontalAlignment.Center, "kurzíva a na střed")
         f.rtbox.Select(6, 4)
         Ověřit(Not f.rtbox.SelectionFont.Italic, "zbytek textu beze změny")
+        f.rtbox.Select(0, 4)
+        Klik(f.btnUnderline)
+        f.rtbox.Select(0, 4)
+        Ověřit(f.rtbox.SelectionFont.Italic And f.rtbox.SelectionFont.Underline, "podtržení ponechá kurzívu")
+        Klik(f.btnItalic)
+        f.rtbox.Select(0, 4)
+        Ověřit(Not f.rtbox.SelectionFont.Italic And f.rtbox.SelectionFont.Underline, "bez kurzívy zůstane podtržení")
+    End Sub
+
+    Sub TestVelikostPonecháPísmoAStyl()
+        Dim f = Spustit()
+        Dim rodina = f.cbFont.Items.Cast(Of String).First(Function(r) r <> f.rtbox.Font.FontFamily.Name And r <> f.cbFont.Text)
+        f.rtbox.Text = "Ahoj svete"
+        f.rtbox.Select(0, 4)
+        f.rtbox.SelectionFont = New Font(rodina, 10, FontStyle.Underline)
+        f.rtbox.GetType.GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.rtbox, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Ověřit(f.cbFont.Text = rodina And f.btnUnderline.Checked, "písmo a podtržení výběru " & f.cbFont.Text)
+        f.cbSize.Text = "14"
+        f.rtbox.Select(0, 4)
+        Ověřit(f.rtbox.SelectionFont.FontFamily.Name = rodina And f.rtbox.SelectionFont.Size = 14 And f.rtbox.SelectionFont.Underline, "14 bodů, písmo i podtržení zůstalo: " & f.rtbox.SelectionFont.ToString)
     End Sub
 
     Sub TestNáhledTiskuObsáhneCelýText()
@@ -78,7 +98,7 @@ Module EditorTests
         f.rtbox.Select(0, 5)
         myš.Invoke(f.rtbox, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
         Ověřit(f.btnBold.Checked And Not f.btnItalic.Checked, "tučné zaškrtnuto " & f.rtbox.SelectionFont.Bold & f.rtbox.SelectedText & f.panPoznámka.Text)
-        f.rtbox.Select(7, 6)
+        f.rtbox.Select(6, 6)
         myš.Invoke(f.rtbox, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
         Ověřit(Not f.btnBold.Checked, "obyčejný text")
     End Sub

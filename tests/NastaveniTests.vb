@@ -41,6 +41,10 @@ Module NastaveniTests
         Ověřit(f.lblJumpNáhled.Text.Contains("3: Práce\úkoly.rtf"), "náhled " & f.lblJumpNáhled.Text)
         f.XtraTabControl1.SelectedTabPageIndex = 0 : Pumpovat(50)
         Ověřit(f.chbtnPřipíchnuté3.Enabled And f.chbtnPřipíchnuté3.Text = "Práce\úkoly.rtf", "tlačítko 3")
+        f.rtbox.Text = "Nová"
+        Odpovědi.Enqueue(DialogResult.Yes)
+        Klik(f.chbtnPřipíchnuté3)
+        Ověřit(f.rtbox.Text = "Nová", "nová poznámka čeká na název")
         Klik(f.chbtnPřipíchnuté3)
         Ověřit(f.rtbox.Text.TrimEnd = "Zavolat" And f.panPoznámka.Text = "Práce \ úkoly.rtf", "otevřená poznámka " & f.panPoznámka.Text)
     End Sub

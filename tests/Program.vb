@@ -128,6 +128,11 @@ Module Program
         Pumpovat(50)
     End Sub
 
+    ''' <summary>Opens the named note of the first group.</summary>
+    Sub Otevřít(ByVal f As Form1, ByVal poznámka As String)
+        Otevřít(f, 0, f.treePoznámky.Nodes(0).Nodes.Cast(Of TreeNode).ToList.FindIndex(Function(n) n.Text = poznámka))
+    End Sub
+
     Sub Poznámka(ByVal skupina As String, ByVal název As String, ByVal text As String)
         My.Computer.FileSystem.CreateDirectory(Data & "\" & skupina)
         Using rtb As New RichTextBox

@@ -59,7 +59,8 @@ Partial Public Class Form1 : Inherits KryptonForm : Implements IComparer
         If Me.SharePath = My.Application.Info.DirectoryPath Then Me.SharePath = My.Application.Info.DirectoryPath & "\" & My.User.Name
 
         ' Write-rights probe: a folder named after the month number (1 to 12) is created and
-        ' deleted; any failure in either folder sets Kontrola.
+        ' deleted; any failure in either folder sets Kontrola. In the data folder an existing
+        ' folder of that name is a group, and it is left alone.
         Dim Kontrola As Boolean = False    'Práv na vytvoření a vytvoření složky logu v adresáři Golda.
         Try
             My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\" & Now.Month)
@@ -68,8 +69,9 @@ Partial Public Class Form1 : Inherits KryptonForm : Implements IComparer
         End Try
 
         Try
+            Dim existujícíSkupina As Boolean = My.Computer.FileSystem.DirectoryExists(Me.SharePath & "\" & Now.Month)
             My.Computer.FileSystem.CreateDirectory(Me.SharePath & "\" & Now.Month)
-            My.Computer.FileSystem.DeleteDirectory(Me.SharePath & "\" & Now.Month, FileIO.DeleteDirectoryOption.DeleteAllContents)
+            If Not existujícíSkupina Then My.Computer.FileSystem.DeleteDirectory(Me.SharePath & "\" & Now.Month, FileIO.DeleteDirectoryOption.DeleteAllContents)
         Catch ex As Exception : Kontrola = True
         End Try
 
@@ -113,7 +115,7 @@ Partial Public Class Form1 : Inherits KryptonForm : Implements IComparer
                 ' as ".rtf".
                 cestaText = Me.CommandInputArg : cestaText = cestaText.Remove(cestaText.Length - 4, 4)
                 Dim y As Integer
-                For y = 0 To cestaText.Length
+                For y = 0 To cestaText.Length - 1
                     If cestaText(cestaText.Length - 1 - y) = "\" Then
                         Část1 = cestaText.Substring(cestaText.Length - y, y)
                         cestaText = cestaText.Remove(cestaText.Length - y - 1, Část1.Length + 1)
@@ -121,7 +123,7 @@ Partial Public Class Form1 : Inherits KryptonForm : Implements IComparer
                     End If
                 Next
                 ' Continuing the example, Část2 = "Work", the group folder name.
-                For y = 0 To cestaText.Length
+                For y = 0 To cestaText.Length - 1
                     If cestaText(cestaText.Length - 1 - y) = "\" Then
                         Část2 = cestaText.Substring(cestaText.Length - y, y)
                         Exit For
