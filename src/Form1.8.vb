@@ -251,10 +251,8 @@ Partial Public Class Form1
         End If
 
         ' Saving runs first, before Skupina_Poznámka is overwritten with the favourite's values.
-        ' Only index 1 of otevřeno_uloženo is checked; a note left unsaved (a new one to be
-        ' named, or a failed write) stays open.
+        ' Only index 1 of otevřeno_uloženo is checked.
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         ' Button N reads ItemNSek and ItemNPoz from the same JumpList section that fills jump list
         ' slot N. A missing key gives "-" for that part.
@@ -273,7 +271,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item2Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item2Poz", "-")
@@ -286,7 +283,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item3Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item3Poz", "-")
@@ -299,7 +295,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item4Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item4Poz", "-")
@@ -312,7 +307,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item5Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item5Poz", "-")
@@ -325,7 +319,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item6Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item6Poz", "-")
@@ -339,7 +332,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item7Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item7Poz", "-")
@@ -352,7 +344,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item8Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item8Poz", "-")
@@ -365,7 +356,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item9Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item9Poz", "-")
@@ -378,7 +368,6 @@ Partial Public Class Form1
         End If
 
         If otevřeno_uloženo(1) = False Then UložitPoznámku()
-        If otevřeno_uloženo(1) = False Then Exit Sub
 
         Skupina_Poznámka(0) = ini.ReadString("JumpList", "Item10Sek", "-")
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item10Poz", "-")

@@ -17,6 +17,9 @@ Partial Public Class Form1
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, System.Reflection.MethodBase.GetCurrentMethod().Name)
             Threading.Thread.Sleep(3)
         End If
+        ' A note that the caller's save left unsaved (a new one to be named, or a failed write)
+        ' stays open under its own names.
+        If otevřeno_uloženo(1) = False Then Skupina_Poznámka = If(otevřeno_uloženo(0), Split(panPoznámka.Text, " \ "), New String(1) {}) : Exit Sub
 
         For y = 0 To iniCO.GetSectionNames.Count - 1
             ' iniCO holds one section per open window, named by that window's COlabel, whose "co"
@@ -222,8 +225,6 @@ Partial Public Class Form1
             'vytvoření proměnné
             If otevřeno_uloženo(1) = False Then
                 UložitPoznámku()
-                ' A note left unsaved (a new one to be named, or a failed write) stays open.
-                If otevřeno_uloženo(1) = False Then Exit Sub
             End If
             Skupina_Poznámka(0) = treePoznámky.SelectedNode.FullPath.ToString.Replace("\" & treePoznámky.SelectedNode.Text, "")
             Skupina_Poznámka(1) = treePoznámky.SelectedNode.Text
