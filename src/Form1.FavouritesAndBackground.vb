@@ -23,14 +23,14 @@ Partial Public Class Form1
         ini.Write("JumpList", slot & "Sek", cbJumpSku.Text)
         ini.Write("JumpList", slot & "Poz", cbJumpPoz.Text)
         ini.Write("JumpList", slot & "Path", SharePath & "\" & cbJumpSku.Text & "\" & cbJumpPoz.Text)
-        NáhledPoložekJL() : NačteníSprávce() : Připíchnuté() : zápsiJumplistu()
+        NáhledPoložekJL() : NačteníSprávce() : Připíchnuté() : zápisJumplistu()
     End Sub
 
     Private Sub KryptonButton25_Click(sender As System.Object, e As System.EventArgs) Handles KryptonButton25.Click
         If Log Then logIni.Write(DateString, TimeString & " " & Now.Millisecond, MethodBase.GetCurrentMethod().Name) : Threading.Thread.Sleep(3)
         ini.Write("JumpList", "Item" & KryptonTrackBar1.Value & "Name", "-")
         ini.Write("JumpList", "Item" & KryptonTrackBar1.Value & "Path", "")
-        NáhledPoložekJL() : NačteníSprávce() : Připíchnuté() : zápsiJumplistu()
+        NáhledPoložekJL() : NačteníSprávce() : Připíchnuté() : zápisJumplistu()
     End Sub
 
 #End Region

@@ -247,7 +247,7 @@ Partial Public Class Form1
         If Under = True Then btnUnderline.Checked = True : btnUnderline_Click(Nothing, Nothing) : Exit Sub
     End Sub
 
-    Private Sub KryptonComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbFont.SelectedIndexChanged
+    Private Sub cbFont_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbFont.SelectedIndexChanged
         If Log Then logIni.Write(DateString, TimeString & " " & Now.Millisecond, MethodBase.GetCurrentMethod().Name) : Threading.Thread.Sleep(3)
         Dim CountStyles(1) As Integer
         ' změnaFontu is set only when the list is opened, so setting cbFont.Text from

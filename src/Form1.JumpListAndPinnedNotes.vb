@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Rebuilds the favourites category of the jump list from up to ten JumpList slots in the ini.
     ''' </summary>
-    Public Sub zápsiJumplistu()               'facha na jumpliste
+    Public Sub zápisJumplistu()               'facha na jumpliste
         If Log Then
             ' The log key is the time plus an unpadded millisecond count, e.g. 14:03:07 and 5 ms
             ' give "14:03:07 5", under a section named by the date. The 3 ms pause keeps the next
@@ -244,7 +244,7 @@ Partial Public Class Form1
         ' read sender or e.
         rtbox_MouseUp(Nothing, Nothing)
     End Sub
-    Private Sub KryptonCheckButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté1.Click
+    Private Sub chbtnPřipíchnuté1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté1.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -264,7 +264,7 @@ Partial Public Class Form1
     ''' Same as button 1 but for slot 2; the handlers up to button 10 follow this pattern with their
     ''' own slot number.
     ''' </summary>
-    Private Sub KryptonCheckButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté2.Click
+    Private Sub chbtnPřipíchnuté2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté2.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -276,7 +276,7 @@ Partial Public Class Form1
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item2Poz", "-")
         otevřítPoznámku()
     End Sub
-    Private Sub KryptonCheckButton3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté3.Click
+    Private Sub chbtnPřipíchnuté3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté3.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -288,7 +288,7 @@ Partial Public Class Form1
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item3Poz", "-")
         otevřítPoznámku()
     End Sub
-    Private Sub KryptonCheckButton4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté4.Click
+    Private Sub chbtnPřipíchnuté4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté4.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -300,7 +300,7 @@ Partial Public Class Form1
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item4Poz", "-")
         otevřítPoznámku()
     End Sub
-    Private Sub KryptonCheckButton5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté5.Click
+    Private Sub chbtnPřipíchnuté5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté5.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -312,7 +312,7 @@ Partial Public Class Form1
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item5Poz", "-")
         otevřítPoznámku()
     End Sub
-    Private Sub KryptonCheckButton6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté6.Click
+    Private Sub chbtnPřipíchnuté6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté6.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -325,7 +325,7 @@ Partial Public Class Form1
         otevřítPoznámku()
     End Sub
 
-    Private Sub KryptonCheckButton7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté7.Click
+    Private Sub chbtnPřipíchnuté7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté7.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -337,7 +337,7 @@ Partial Public Class Form1
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item7Poz", "-")
         otevřítPoznámku()
     End Sub
-    Private Sub KryptonCheckButton8_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté8.Click
+    Private Sub chbtnPřipíchnuté8_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté8.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -349,7 +349,7 @@ Partial Public Class Form1
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item8Poz", "-")
         otevřítPoznámku()
     End Sub
-    Private Sub KryptonCheckButton9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté9.Click
+    Private Sub chbtnPřipíchnuté9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté9.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)
@@ -361,7 +361,7 @@ Partial Public Class Form1
         Skupina_Poznámka(1) = ini.ReadString("JumpList", "Item9Poz", "-")
         otevřítPoznámku()
     End Sub
-    Private Sub KryptonCheckButton10_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté10.Click
+    Private Sub chbtnPřipíchnuté10_Click(ByVal sender As Object, ByVal e As EventArgs) Handles chbtnPřipíchnuté10.Click
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod.Name)
             Threading.Thread.Sleep(3)

@@ -216,7 +216,7 @@ La:
 
             If Skupina_Poznámka(1) = "" Then otevřeno_uloženo(0) = False : otevřeno_uloženo(1) = True
 
-            SestaveníStulů()
+            SestaveníStylů()
             XtraTabControl1_SelectedPageChanged(Nothing, Nothing)
 
             ' Load is cleared only on this path; the elevation exit and the external-file return

@@ -96,7 +96,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub KryptonButton1_Click(sender As Object, e As EventArgs) Handles btnVyřešit.Click
+    Private Sub btnVyřešit_Click(sender As Object, e As EventArgs) Handles btnVyřešit.Click
 
         If Log = True Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, System.Reflection.MethodInfo.GetCurrentMethod.Name)

@@ -16,7 +16,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Fills the style list with the sections of styles.ini, one section a style.
     ''' </summary>
-    Public Sub SestaveníStulů()
+    Public Sub SestaveníStylů()
         If Log Then logIni.Write(DateString, TimeString & " " & Now.Millisecond, MethodBase.GetCurrentMethod().Name) : Threading.Thread.Sleep(3)
         lbStyly.Items.Clear()
         For Each styl As String In iniStyles.GetSectionNames

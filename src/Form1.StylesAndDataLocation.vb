@@ -31,7 +31,7 @@ Partial Public Class Form1
         iniStyles.Write(tbStyleNew.Text, "Font", cbFont.SelectedItem)
         ' Rebuild the list after all keys are written so the new style shows with its full
         ' settings.
-        SestaveníStulů()
+        SestaveníStylů()
         tbStyleNew.Text = ""
     End Sub
 
@@ -46,7 +46,7 @@ Partial Public Class Form1
         End If
         ' The section name is the list item text. The preview is cleared because the style it
         ' showed is gone.
-        Try : iniStyles.DeleteSection(lbStyly.SelectedItem) : lblNáhledstylu.Text = "" : SestaveníStulů() : Catch ex As Exception : End Try
+        Try : iniStyles.DeleteSection(lbStyly.SelectedItem) : lblNáhledstylu.Text = "" : SestaveníStylů() : Catch ex As Exception : End Try
     End Sub
 
     Private Sub ButtonSpecHeaderGroup2_Click(sender As System.Object, e As System.EventArgs) Handles ButtonSpecHeaderGroup2.Click
@@ -156,7 +156,7 @@ Partial Public Class Form1
         If iniStyles.ReadString(lbStyly.SelectedItem, "Font", "not/95") <> "not/95" Then
             změnaFontu = True
             cbFont.Text = iniStyles.ReadString(lbStyly.SelectedItem, "Font", "not/95")
-            KryptonComboBox1_SelectedIndexChanged(Nothing, Nothing)
+            cbFont_SelectedIndexChanged(Nothing, Nothing)
         End If
         ' Flags were written as Boolean strings, so only "True" is acted on. A stored False leaves
         ' the button as it is.
@@ -305,7 +305,7 @@ Partial Public Class Form1
         KryptonButton34.Enabled = True
     End Sub
 
-    Private Sub KryptonRadioButton2_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonRadioButton2.CheckedChanged
+    Private Sub KryptonRadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonRadioButton2.CheckedChanged
         If Log Then
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, Reflection.MethodBase.GetCurrentMethod().Name)
             Threading.Thread.Sleep(3)

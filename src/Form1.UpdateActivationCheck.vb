@@ -92,7 +92,7 @@ Partial Public Class Form1
         Try
             MYjumplist = JumpList.CreateJumpList
             MYjumplist.ClearAllUserTasks()
-            zápsiJumplistu()
+            zápisJumplistu()
         Catch ex As Exception
 
         End Try
@@ -174,7 +174,7 @@ Partial Public Class Form1
 
 #Region "Timer"
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timAktualizace.Tick
+    Private Sub timAktualizace_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timAktualizace.Tick
         Try
             timAktualizace.Enabled = False
             bgwAktualizace.RunWorkerAsync()
