@@ -19,7 +19,7 @@ Partial Public Class Form1
         Try
             ' SelectionFont is Nothing when the selection mixes fonts, and then no style is
             ' applied.
-            If rtbox.SelectionFont Is Nothing = False Then
+            If rtbox.SelectionFont IsNot Nothing Then
                 Dim Previous As Font = rtbox.SelectionFont
                 ' Style keeps the selection's other styles, and italic is added or dropped.
                 Dim Style As FontStyle = Previous.Style And Not FontStyle.Italic
@@ -34,7 +34,7 @@ Partial Public Class Form1
     Private Sub btnUnderline_Click(sender As System.Object, e As System.EventArgs) Handles btnUnderline.Click
         If Log Then logIni.Write(DateString, TimeString & " " & Now.Millisecond, MethodBase.GetCurrentMethod().Name) : Threading.Thread.Sleep(3)
         Try
-            If rtbox.SelectionFont Is Nothing = False Then
+            If rtbox.SelectionFont IsNot Nothing Then
                 Dim Previous As Font = rtbox.SelectionFont
                 ' Style keeps the selection's other styles, and underline is added or dropped.
                 Dim Style As FontStyle = Previous.Style And Not FontStyle.Underline
@@ -121,7 +121,7 @@ Partial Public Class Form1
 
     Private Sub rtbox_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles rtbox.MouseUp
         If Log Then logIni.Write(DateString, TimeString & " " & Now.Millisecond, MethodBase.GetCurrentMethod().Name) : Threading.Thread.Sleep(3)
-        Dim CountAlingmet As Integer
+        Dim CountAlignment As Integer
 
         Dim CountStyles(1) As Integer
 
@@ -182,7 +182,7 @@ Partial Public Class Form1
             Try
                 If rtbox.SelectionAlignment = HorizontalAlignment.Left Then
                     btnLeft.Checked = True
-                    CountAlingmet += 1
+                    CountAlignment += 1
 
                 Else
                     btnLeft.Checked = False
@@ -196,7 +196,7 @@ Partial Public Class Form1
             Try
                 If rtbox.SelectionAlignment = HorizontalAlignment.Right Then
                     btnRight.Checked = True
-                    CountAlingmet += 1
+                    CountAlignment += 1
                 Else
                     btnRight.Checked = False
                 End If
@@ -206,7 +206,7 @@ Partial Public Class Form1
             Try
                 If rtbox.SelectionAlignment = HorizontalAlignment.Center Then
                     btnCenter.Checked = True
-                    CountAlingmet += 1
+                    CountAlignment += 1
                 Else
                     btnCenter.Checked = False
                 End If
@@ -288,7 +288,7 @@ Partial Public Class Form1
         If Log Then logIni.Write(DateString, TimeString & " " & Now.Millisecond, MethodBase.GetCurrentMethod().Name) : Threading.Thread.Sleep(3)
         ' Setting WhiteSmoke before the flag is set means this change is not applied. It also lets
         ' picking the current text colour still raise SelectedColorChanged.
-        If Not změnaBarvy Then btnColor.SelectedColor = Color.WhiteSmoke : změnabarvy = True
+        If Not změnabarvy Then btnColor.SelectedColor = Color.WhiteSmoke : změnabarvy = True
     End Sub
 
     Private Sub btnColor_SelectedColorChanged(sender As Object, e As ComponentFactory.Krypton.Toolkit.ColorEventArgs) Handles btnColor.SelectedColorChanged
@@ -296,8 +296,8 @@ Partial Public Class Form1
         If aktivováno = 0 Then NeaktivovánoZobrazitStav() : Exit Sub
         ' Only a change that follows the drop-down is applied, and it disarms the flag. Colour
         ' changes from rtbox_MouseUp are not applied.
-        If změnaBarvy = True Then rtbox.SelectionColor = btnColor.SelectedColor : změnabarvy = False
-        If změnaBarvy = False Then změnabarvy = False
+        If změnabarvy = True Then rtbox.SelectionColor = btnColor.SelectedColor : změnabarvy = False
+        If změnabarvy = False Then změnabarvy = False
         rtbox.Focus()
 
     End Sub

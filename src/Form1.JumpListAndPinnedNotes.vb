@@ -30,7 +30,7 @@ Partial Public Class Form1
             ' VB's And evaluates both sides, so the path is read and checked even when the name is
             ' empty. A slot is added only if it has a name and its file exists. Empty or stale
             ' slots are skipped without shifting the rest, so the menu keeps slot order 1 to 10.
-            If ini.ReadString("JumpList", "Item1Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item1Path", ""))) Then    'zmena popisku vuykonávacího souboru
+            If ini.ReadString("JumpList", "Item1Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item1Path", "")) Then    'zmena popisku vuykonávacího souboru
 
                 ' Every link relaunches this same executable, and the note to open travels only in
                 ' Arguments. Me.Text is replaced by the item name on the next line.
@@ -52,7 +52,7 @@ Partial Public Class Form1
                 oblibené.AddJumpListItems(jumpList1)                         'přidaní do nové skupiny
             End If
             '############################################
-            If ini.ReadString("JumpList", "Item2Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item2Path", ""))) Then
+            If ini.ReadString("JumpList", "Item2Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item2Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item2Name", "")
@@ -65,7 +65,7 @@ Partial Public Class Form1
                 oblibené.AddJumpListItems(jumpList1)
             End If
             '############################################
-            If ini.ReadString("JumpList", "Item3Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item3Path", ""))) Then
+            If ini.ReadString("JumpList", "Item3Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item3Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item3Name", "")
@@ -79,7 +79,7 @@ Partial Public Class Form1
             End If
             '############################################
 
-            If ini.ReadString("JumpList", "Item4Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item4Path", ""))) Then
+            If ini.ReadString("JumpList", "Item4Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item4Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item4Name", "")
@@ -92,7 +92,7 @@ Partial Public Class Form1
                 oblibené.AddJumpListItems(jumpList1)
             End If
             '############################################
-            If ini.ReadString("JumpList", "Item5Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item5Path", ""))) Then
+            If ini.ReadString("JumpList", "Item5Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item5Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item5Name", "")
@@ -105,7 +105,7 @@ Partial Public Class Form1
                 oblibené.AddJumpListItems(jumpList1)
             End If
             '############################################
-            If ini.ReadString("JumpList", "Item6Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item6Path", ""))) Then
+            If ini.ReadString("JumpList", "Item6Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item6Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item6Name", "")
@@ -118,7 +118,7 @@ Partial Public Class Form1
                 oblibené.AddJumpListItems(jumpList1)
             End If
             '############################################
-            If ini.ReadString("JumpList", "Item7Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item7Path", ""))) Then
+            If ini.ReadString("JumpList", "Item7Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item7Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item7Name", "")
@@ -131,7 +131,7 @@ Partial Public Class Form1
                 oblibené.AddJumpListItems(jumpList1)
             End If
             '############################################
-            If ini.ReadString("JumpList", "Item8Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item8Path", ""))) Then
+            If ini.ReadString("JumpList", "Item8Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item8Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item8Name", "")
@@ -144,7 +144,7 @@ Partial Public Class Form1
                 oblibené.AddJumpListItems(jumpList1)
             End If
             '############################################
-            If ini.ReadString("JumpList", "Item9Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item9Path", ""))) Then
+            If ini.ReadString("JumpList", "Item9Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item9Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item9Name", "")
@@ -157,7 +157,7 @@ Partial Public Class Form1
                 oblibené.AddJumpListItems(jumpList1)
             End If
             '############################################
-            If ini.ReadString("JumpList", "Item10Name", "") <> "" And My.Computer.FileSystem.FileExists((ini.ReadString("JumpList", "Item10Path", ""))) Then
+            If ini.ReadString("JumpList", "Item10Name", "") <> "" And My.Computer.FileSystem.FileExists(ini.ReadString("JumpList", "Item10Path", "")) Then
 
                 Dim jumpList1 = New JumpListLink(Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
                 jumpList1.Title = ini.ReadString("JumpList", "Item10Name", "")

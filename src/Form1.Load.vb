@@ -131,9 +131,8 @@ Partial Public Class Form1 : Inherits KryptonForm : Implements IComparer
                 Next
 
                 If Not My.Computer.FileSystem.FileExists(SharePath & "\" & Skupina_Poznámka(0) & "\" & Skupina_Poznámka(1)) And My.Computer.FileSystem.FileExists(Me.CommandInputArg) Then
-                    ' Not binds looser than =, so this test is true only when the path's last
-                    ' three characters are exactly "dll", case-sensitive.
-                    If (Not Me.CommandInputArg.Substring(Me.CommandInputArg.Length - 3, 3) = "dll") = False Then
+                    ' Only a path ending in "dll", case-sensitive, opens as a private note.
+                    If Me.CommandInputArg.Substring(Me.CommandInputArg.Length - 3, 3) = "dll" Then
 
                         Me.panPoznámka.Text = "Externí soubor"
                         Me.tabMožnosti.Visible = False : Me.XtraTabControl1.TabPages(1).PageEnabled = False : Me.XtraTabControl1.TabPages(2).PageEnabled = False : Me.XtraTabControl1.TabPages(3).PageEnabled = False : Me.panAudioTack.Enabled = False
@@ -255,11 +254,11 @@ La:
 
         ' The top-left 700 × 350 pixels of the layout image become the form background.
         Dim zdroj As New Rectangle(0, 0, 700, 350)
-        Dim obrKula As System.Drawing.Image = Me.StateCommon.Header.Back.Image
+        Dim obrázekStylu As System.Drawing.Image = Me.StateCommon.Header.Back.Image
         Dim Obrázek1 As New Drawing.Bitmap(zdroj.Width, zdroj.Height)
-        Using ZAVKO As Graphics = Graphics.FromImage(Obrázek1)
-            ZAVKO.DrawImage(obrKula, New Rectangle(0, 0, zdroj.Width, zdroj.Height), zdroj, GraphicsUnit.Pixel)
-            Me.StateCommon.Back.Image = DirectCast(Obrázek1, Image)
+        Using gObrázek As Graphics = Graphics.FromImage(Obrázek1)
+            gObrázek.DrawImage(obrázekStylu, New Rectangle(0, 0, zdroj.Width, zdroj.Height), zdroj, GraphicsUnit.Pixel)
+            Me.StateCommon.Back.Image = Obrázek1
         End Using
 
         Dim _Crop As New Rectangle(0, 0, 700, 350)
@@ -269,7 +268,7 @@ La:
             ' The same region is drawn onto the panel shifted by (LayoutCorX + 8, LayoutCorY −
             ' 30); with both at 0 it is drawn at (8, −30).
             gCrop.DrawImage(_imgCrop, New Rectangle(Me.LayoutCorX.Value + 8, Me.LayoutCorY.Value - 30, _Crop.Width, _Crop.Height), _Crop, GraphicsUnit.Pixel)
-            Me.KryptonPanel2.StateCommon.Image = DirectCast(CropImage, Image)
+            Me.KryptonPanel2.StateCommon.Image = CropImage
         End Using
 
     End Sub

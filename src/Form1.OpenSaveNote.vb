@@ -219,14 +219,14 @@ Partial Public Class Form1
         ' Removing "\" plus the node text leaves FullPath unchanged only for a top-level group
         ' node, which is deselected instead of opened. Example: "Work\a.rtf" with text "a.rtf"
         ' gives "Work", so it is a note in group Work.
-        If treePoznámky.SelectedNode.FullPath.ToString.Replace("\" & treePoznámky.SelectedNode.Text, "") = treePoznámky.SelectedNode.FullPath.ToString Then
+        If treePoznámky.SelectedNode.FullPath.Replace("\" & treePoznámky.SelectedNode.Text, "") = treePoznámky.SelectedNode.FullPath Then
             treePoznámky.SelectedNode = Nothing
         Else
             'vytvoření proměnné
             If otevřeno_uloženo(1) = False Then
                 UložitPoznámku()
             End If
-            Skupina_Poznámka(0) = treePoznámky.SelectedNode.FullPath.ToString.Replace("\" & treePoznámky.SelectedNode.Text, "")
+            Skupina_Poznámka(0) = treePoznámky.SelectedNode.FullPath.Replace("\" & treePoznámky.SelectedNode.Text, "")
             Skupina_Poznámka(1) = treePoznámky.SelectedNode.Text
             otevřítPoznámku()
         End If

@@ -16,7 +16,7 @@ Partial Public Class Form1
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, System.Reflection.MethodBase.GetCurrentMethod().Name)
             Threading.Thread.Sleep(3)
         End If
-        Dim OK As String, Path As String, Nový As String, ChPcn As Boolean = True, ChSme As Boolean = True
+        Dim OK As String, Nový As String, doit As Boolean = True
         If rbVýchozí.Checked Then
             ' With the default option, the new path is the program folder with a trailing
             ' backslash. The label comparison below is a plain string match, so "C:\x" and "C:\x\"
@@ -30,17 +30,16 @@ Partial Public Class Form1
 
             End Try
         End If
-        Path = ini.ReadString("DataPath", My.User.Name, My.Application.Info.DirectoryPath & "\")
         Nový = tbNewPath.Text
         If lblAktualPath.Text = Nový Then
             KryptonMessageBox.Show("Aktuálně používané umístění je shodné s novým. Zadejte prosím jiné", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            ChPcn = False
+            doit = False
         End If
-        If ChPcn And Not My.Computer.FileSystem.DirectoryExists(tbNewPath.Text) Then
+        If doit And Not My.Computer.FileSystem.DirectoryExists(tbNewPath.Text) Then
             KryptonMessageBox.Show("Zadaná složka neexistuje", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            ChPcn = False
+            doit = False
         End If
-        If ChPcn Then
+        If doit Then
             OK = "OK"
             If OK = "OK" Then
                 ' The data path is stored per user name in the DataPath section. The label is then
@@ -380,22 +379,22 @@ Partial Public Class Form1
             logIni.Write(DateString, TimeString & " " & Now.Millisecond, System.Reflection.MethodBase.GetCurrentMethod().Name)
             Threading.Thread.Sleep(3)
         End If
-        Dim TS As TimeSpan, zip As String
+        Dim TS As TimeSpan, čas As String
         Try
             ' TimeSpan splits the seconds, but only Minutes and Seconds are shown, so hours are
             ' dropped. For example, 65 shows "01:05", and 3725 (1 h 2 min 5 s) shows "02:05".
             TS = New TimeSpan(0, 0, tbAudioTack.Value)
             If TS.Minutes < 10 Then
-                zip = "0" & TS.Minutes & ":"
+                čas = "0" & TS.Minutes & ":"
             Else
-                zip = TS.Minutes & ":"
+                čas = TS.Minutes & ":"
             End If
             If TS.Seconds < 10 Then
-                zip &= "0" & TS.Seconds
+                čas &= "0" & TS.Seconds
             Else
-                zip &= TS.Seconds
+                čas &= TS.Seconds
             End If
-            lblAudioTrackerPoint.Text = zip
+            lblAudioTrackerPoint.Text = čas
         Catch ex As Exception
             ' If the value cannot be formatted, the label falls back to "00:00".
             lblAudioTrackerPoint.Text = "00:00"

@@ -145,8 +145,7 @@ Partial Public Class Form1
         If lbStyly.SelectedIndex = -1 Then Exit Sub
         ' Color is stored as a signed ARGB integer and read back as a string. The default "-1" is
         ' 0xFFFFFFFF, which is opaque white (A=255, R=255, G=255, B=255).
-        Dim koupit As Color = Color.FromArgb(iniStyles.ReadString(lbStyly.SelectedItem, "Color", "-1"))
-        btnColor.SelectedColor = koupit
+        btnColor.SelectedColor = Color.FromArgb(iniStyles.ReadString(lbStyly.SelectedItem, "Color", "-1"))
         ' The flag is set before the colour handler is called directly, with no sender.
         změnabarvy = True
         btnColor_SelectedColorChanged(Nothing, Nothing)
@@ -256,7 +255,6 @@ Partial Public Class Form1
             tbNewPath.Text = My.Application.Info.DirectoryPath & "\" & My.User.Name
             Try : My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\" & My.User.Name) : Catch ex As Exception : End Try
         End If
-        Dim OldPath As String = ini.ReadString("DataPath", My.User.Name, My.Application.Info.DirectoryPath & "\")
         Dim NewPath As String = tbNewPath.Text
         Dim doit As Boolean = True, move As Boolean = True
         ' This is an exact string comparison against the shown path, so paths that differ only in
@@ -328,7 +326,6 @@ Partial Public Class Form1
             tbNewPath.Text = My.Application.Info.DirectoryPath & "\" & My.User.Name
             Try : My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\" & My.User.Name) : Catch ex As Exception : End Try
         End If
-        Dim OldPath As String = ini.ReadString("DataPath", My.User.Name, My.Application.Info.DirectoryPath & "\")
         Dim NewPath As String = tbNewPath.Text
         Dim doit As Boolean = True, move As Boolean = True
         If lblAktualPath.Text = NewPath Then KryptonMessageBox.Show("Aktuálně používané umístění je shodné s novým. Zadejte prosím jiné", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation) : doit = False
