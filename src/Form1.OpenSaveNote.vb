@@ -121,9 +121,10 @@ Partial Public Class Form1
                 Exit Sub
             End Try
         Else
-            ' An empty new note has nothing to save, so closing is allowed.
+            ' An empty new note has nothing to save, so it counts as saved and closing is allowed.
             If rtbox.Text.Length = 0 Then
                 zavírání = True
+                otevřeno_uloženo(1) = True
             Else
                 ' Saving a new note needs a name, so the options panel is opened and the method
                 ' returns without clearing the editor.

@@ -142,11 +142,10 @@ Partial Public Class Form1
             Skupina_Poznámka(1) = Nothing
             Skupina_Poznámka(0) = Nothing
             otevřeno_uloženo(0) = False
+            rtbox.Text = ""
             ' Marking the cleared note as saved stops the next tab switch from calling
             ' UložitPoznámku again.
             otevřeno_uloženo(1) = True
-
-            rtbox.Text = ""
         End If
 
 

@@ -51,6 +51,11 @@ Module StartTests
         Ověřit(f.rtbox.Text = "Nová" And f.panPoznámka.Text = záhlaví And f.tabMožnosti.SelectedTabPageIndex = 2, "nová poznámka čeká na název " & f.panPoznámka.Text)
         Otevřít(f, "a.rtf")
         Ověřit(f.rtbox.Text.TrimEnd = "Alfa", "odpověď Ne otevře vybranou")
+        f.XtraTabControl1.SelectedTabPageIndex = 1 : Pumpovat(50)
+        f.XtraTabControl1.SelectedTabPageIndex = 0 : Pumpovat(50)
+        Otevřít(f, "b.rtf")
+        Ověřit(f.rtbox.Text.TrimEnd = "Beta", "po návratu do editoru se otevře vybraná")
+        Otevřít(f, "a.rtf")
         f.rtbox.Text = "Alfa 2"
         File.Delete(Data & "/Práce/a.rtf") : Directory.CreateDirectory(Data & "/Práce/a.rtf")
         Otevřít(f, "b.rtf")

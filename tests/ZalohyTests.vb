@@ -20,7 +20,10 @@ Module ZalohyTests
     Sub TestZálohaNyníVSeznamu()
         Poznámka("Práce", "úkoly.rtf", "Zavolat")
         Dim f = Spustit()
-        Klik(f.KryptonButton19)
+        ' Leaving an open note for Správa poznámek empties the editor; Zálohy then stays chosen.
+        Otevřít(f, 0, 0)
+        f.XtraTabControl1.SelectedTabPageIndex = 1 : Pumpovat(50)
+        f.XtraTabControl1.SelectedTabPageIndex = 2 : Pumpovat(50)
         Ověřit(f.XtraTabControl1.SelectedTabPageIndex = 2 And f.listZálohy.Items.Count = 0, "prázdná stránka Zálohy")
         File.WriteAllBytes(Zálohy & "/2000-01-01 10-00-00.zip", New Byte() {})
         Klik(f.KryptonButton22)
